@@ -1,0 +1,3 @@
+Public Class VideoMP
+
+End Class
