@@ -540,5 +540,69 @@ public class RealAudioClass : IRealAudio, RealAudio, DRealAudioEvents_Event
 	[DispId(0x162)]
 	[MethodImpl(MethodImplOptions.InternalCall)]
 	public virtual extern void EnsureTranscryptionLicense([MarshalAs(UnmanagedType.BStr), In] string pVal);
+	/// <summary>
+	/// The player's events; the runtime joins each handler to the component through
+	/// DRealAudioEvents_EventProvider.
+	/// </summary>
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnGotoURLEventHandler OnGotoURL;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnClipOpenedEventHandler OnClipOpened;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnClipClosedEventHandler OnClipClosed;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnShowStatusEventHandler OnShowStatus;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnPositionChangeEventHandler OnPositionChange;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnVolumeChangeEventHandler OnVolumeChange;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnMuteChangeEventHandler OnMuteChange;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnTitleChangeEventHandler OnTitleChange;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnAuthorChangeEventHandler OnAuthorChange;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnCopyrightChangeEventHandler OnCopyrightChange;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnPlayStateChangeEventHandler OnPlayStateChange;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnErrorMessageEventHandler OnErrorMessage;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnStatsInfoChangeEventHandler OnStatsInfoChange;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnContactingEventHandler OnContacting;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnPreSeekEventHandler OnPreSeek;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnPostSeekEventHandler OnPostSeek;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnPresentationOpenedEventHandler OnPresentationOpened;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnPresentationClosedEventHandler OnPresentationClosed;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnPreFetchCompleteEventHandler OnPreFetchComplete;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnLButtonDownEventHandler OnLButtonDown;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnLButtonUpEventHandler OnLButtonUp;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnRButtonDownEventHandler OnRButtonDown;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnRButtonUpEventHandler OnRButtonUp;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnMouseMoveEventHandler OnMouseMove;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnKeyDownEventHandler OnKeyDown;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnKeyUpEventHandler OnKeyUp;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnKeyPressEventHandler OnKeyPress;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnBufferingEventHandler OnBuffering;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnStateChangeEventHandler OnStateChange;
+	[method: MethodImpl(MethodImplOptions.InternalCall)]
+	public virtual extern event DRealAudioEvents_OnRecordableStateChangeEventHandler OnRecordableStateChange;
 }
 }

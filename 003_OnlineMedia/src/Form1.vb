@@ -56,9 +56,7 @@ Public Class Form1
             encryptionMethod = EncryptedXml.XmlEncTripleDESUrl
         ElseIf TypeOf Key Is DES Then
             encryptionMethod = EncryptedXml.XmlEncDESUrl
-        End If
-
-        If TypeOf Key Is Rijndael Then
+        ElseIf TypeOf Key Is Rijndael Then
             Select Case Key.KeySize
                 Case 128
                     encryptionMethod = EncryptedXml.XmlEncAES128Url
@@ -206,7 +204,7 @@ Public Class Form1
             Dim myXmlDocument As XmlDocument = New XmlDocument
             Dim ds As DataSet
             Dim myRijndaelManaged As RijndaelManaged = Nothing
-            Dim sSecurityWord As String = "YOUR_BASE64_KEY_HERE"
+            Dim sSecurityWord As String = "6A4mGH2teqCpTyB9/WSFMY23zRHa+/uvY51h6lZVy24="
             myRijndaelManaged = New RijndaelManaged
             myRijndaelManaged.Key = Convert.FromBase64String(sSecurityWord)
             ' No external DTDs or entities are fetched while the list loads.
@@ -275,7 +273,7 @@ Public Class Form1
             Dim myXmlDocument As XmlDocument = New XmlDocument
             Dim ds As DataSet
             Dim myRijndaelManaged As RijndaelManaged = Nothing
-            Dim sSecurityWord As String = "YOUR_BASE64_KEY_HERE"
+            Dim sSecurityWord As String = "6A4mGH2teqCpTyB9/WSFMY23zRHa+/uvY51h6lZVy24="
             myRijndaelManaged = New RijndaelManaged
             myRijndaelManaged.Key = Convert.FromBase64String(sSecurityWord)
             myXmlDocument.XmlResolver = Nothing
@@ -327,7 +325,7 @@ Public Class Form1
 
         Dim myXmlDocument As XmlDocument = New XmlDocument
         Dim myRijndaelManaged As RijndaelManaged = Nothing
-        Dim sSecurityWord As String = "YOUR_BASE64_KEY_HERE"
+        Dim sSecurityWord As String = "6A4mGH2teqCpTyB9/WSFMY23zRHa+/uvY51h6lZVy24="
         Try
 
             myRijndaelManaged = New RijndaelManaged

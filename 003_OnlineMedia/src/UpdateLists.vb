@@ -20,6 +20,18 @@ Partial Public Class UpdateLists
         Me.Controls.Add(pb)
 
     End Sub
+    ''' <summary>
+    ''' Hands the progress bar and the form to tobj and runs its Update on a background thread, so
+    ''' the dialog paints while Timer1 waits for CanClose.
+    ''' </summary>
+    Private Sub UpdateLists_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+        tobj.pb = pb
+        tobj.MainFrm = Me
+        AddHandler tobj.Finished, AddressOf Finished
+        Dim worker As New System.Threading.Thread(AddressOf tobj.Update)
+        worker.IsBackground = True
+        worker.Start()
+    End Sub
     Public Sub Finished()
 
     End Sub

@@ -1,0 +1,14 @@
+#!/usr/bin/env bash
+# Starts OnlineMedia for a user: builds it if needed, starts the portal stand-in (stubs/portal)
+# on this machine, and runs the program with http_proxy pointing at the stand-in.
+set -eu
+cd "$(dirname "$0")"
+port="${PORTAL_PORT:-8765}"
+app=003_OnlineMedia/src/bin/Debug/net48
+[ -f "$app/OnlineMedia.exe" ] || dotnet build 003_OnlineMedia/src/OnlineMedia.vbproj
+python3 stubs/portal/portal.py "$port" 003_OnlineMedia/src/Lists &
+portal=$!
+trap 'kill $portal' EXIT
+sleep 1
+cd "$app"
+MONO_IOMAP=all http_proxy="http://127.0.0.1:$port" mono OnlineMedia.exe

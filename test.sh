@@ -1,0 +1,18 @@
+#!/usr/bin/env bash
+# Builds everything and runs every test: starts an Xvfb display (when none is set) and the portal
+# stand-in (stubs/portal), then runs dotnet test with http_proxy pointing at the stand-in.
+set -eu
+cd "$(dirname "$0")"
+port="${PORTAL_PORT:-8765}"
+export MONO_IOMAP=all DOTNET_CLI_TELEMETRY_OPTOUT=1
+dotnet build OnlineMedia.slnx
+if [ -z "${DISPLAY:-}" ]; then
+  Xvfb :97 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  xvfb=$!
+  export DISPLAY=:97
+fi
+python3 stubs/portal/portal.py "$port" 003_OnlineMedia/src/Lists &
+portal=$!
+trap 'kill $portal ${xvfb:-} 2>/dev/null' EXIT
+sleep 1
+http_proxy="http://127.0.0.1:$port" dotnet test OnlineMedia.slnx --no-build
