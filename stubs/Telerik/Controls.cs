@@ -86,6 +86,22 @@ namespace Telerik.WinControls.UI
                 SetStyle(ControlStyles.SupportsTransparentBackColor, true);
                 Dock = DockStyle.Fill;
             }
+
+            /// <summary>
+            /// Content anchored on all four sides fills the page from its location, whatever size
+            /// the page had when the designer placed it.
+            /// </summary>
+            protected override void OnLayout(LayoutEventArgs e)
+            {
+                base.OnLayout(e);
+                foreach (Control child in Controls)
+                {
+                    if (child.Dock == DockStyle.None && child.Anchor == (AnchorStyles.Top | AnchorStyles.Bottom | AnchorStyles.Left | AnchorStyles.Right))
+                    {
+                        child.Size = new Size(ClientSize.Width - child.Left, ClientSize.Height - child.Top);
+                    }
+                }
+            }
         }
     }
 
@@ -126,6 +142,9 @@ namespace Telerik.WinControls.UI
                 strip.FlowDirection = value == TabPositions.Left ? FlowDirection.TopDown : FlowDirection.LeftToRight;
             }
         }
+
+        /// <summary>Kept as state: the page, not the strip, scrolls.</summary>
+        public override bool AutoScroll { get; set; }
 
         public bool AllTabsEqualHeight { get; set; }
         public int ScrollOffsetStep { get; set; }

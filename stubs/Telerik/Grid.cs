@@ -393,7 +393,8 @@ namespace Telerik.WinControls.UI
                     OnDoubleClick(EventArgs.Empty);
                 }
             };
-            view.CellValueChanged += ViewCellValueChanged;
+            view.CellValueChanged += delegate(object sender, DataGridViewCellEventArgs e) { KeepEdits(e.RowIndex); };
+            view.RowValidated += delegate(object sender, DataGridViewCellEventArgs e) { KeepEdits(e.RowIndex); };
             view.UserDeletingRow += delegate(object sender, DataGridViewRowCancelEventArgs e)
             {
                 GridViewDataRowInfo row = e.Row.Tag as GridViewDataRowInfo;
@@ -570,20 +571,28 @@ namespace Telerik.WinControls.UI
             }
         }
 
-        private void ViewCellValueChanged(object sender, DataGridViewCellEventArgs e)
+        /// <summary>Keeps the values of a row the user edited or added.</summary>
+        private void KeepEdits(int index)
         {
-            if (building || e.RowIndex < 0 || e.ColumnIndex < 0)
+            if (building || readOnly || index < 0 || index >= view.Rows.Count || view.Rows[index].IsNewRow)
             {
                 return;
             }
-            DataGridViewRow shown = view.Rows[e.RowIndex];
+            DataGridViewRow shown = view.Rows[index];
             GridViewDataRowInfo row = shown.Tag as GridViewDataRowInfo;
             if (row == null)
             {
+                if (shown.Cells.Cast<DataGridViewCell>().All(c => c.Value == null))
+                {
+                    return;
+                }
                 row = rows.NewRow(new object[0]);
                 shown.Tag = row;
             }
-            row.Values[Columns[e.ColumnIndex]] = shown.Cells[e.ColumnIndex].Value;
+            for (int i = 0; i < Columns.Count; i++)
+            {
+                row.Values[Columns[i]] = shown.Cells[i].Value;
+            }
         }
     }
 }
