@@ -115,13 +115,19 @@ Friend Module Ui
         Next
     End Sub
 
+    ''' <summary>Double-clicks the selected row, as the user does.</summary>
+    Public Sub DoubleClick(ByVal grid As RadGridView)
+        grid.GetType().GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {EventArgs.Empty})
+        Pump()
+    End Sub
+
     ''' <summary>The lines the grid shows, group headers included.</summary>
     Public Function ShownLines(ByVal grid As RadGridView) As List(Of String)
         Dim view As DataGridView = grid.Controls.OfType(Of DataGridView)().Single()
         Return view.Rows.Cast(Of DataGridViewRow)().Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell)().Where(Function(c) c.Value IsNot Nothing).Select(Function(c) c.Value.ToString().Trim()))).ToList()
     End Function
 
-    ''' <summary>Answers the next message box with OK, as the user does, and returns its text.</summary>
+    ''' <summary>Answers the next message box with OK, as the user does, and returns its text (the box draws it itself).</summary>
     Public Function AnswerMessageBox(ByVal during As Action) As String
         Dim text As String = Nothing
         Dim timer As New System.Windows.Forms.Timer()
@@ -130,7 +136,7 @@ Friend Module Ui
                                    For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                        If open.GetType().Name.Contains("MessageBox") Then
                                            open.Invoke(New MethodInvoker(Sub()
-                                                                             text = String.Join(" ", open.Controls.Cast(Of Control)().Select(Function(c) c.Text))
+                                                                             text = String.Join(" ", open.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) f.GetValue(open)))
                                                                              open.Controls.OfType(Of Button)().First().PerformClick()
                                                                          End Sub))
                                            timer.Stop()
