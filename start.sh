@@ -5,7 +5,7 @@ set -eu
 cd "$(dirname "$0")"
 port="${PORTAL_PORT:-8765}"
 app=003_OnlineMedia/src/bin/Debug/net48
-[ -f "$app/OnlineMedia.exe" ] || dotnet build 003_OnlineMedia/src/OnlineMedia.vbproj
+dotnet build -nologo -v q 003_OnlineMedia/src/OnlineMedia.vbproj
 python3 stubs/portal/portal.py "$port" 003_OnlineMedia/src/Lists &
 portal=$!
 trap 'kill $portal' EXIT

@@ -86,7 +86,7 @@ namespace Telerik.WinControls
 
         public event EventHandler Click;
 
-        public RadItem Parent { get; internal set; }
+        internal RadItem Parent { get; set; }
 
         internal Control OwnerControl { get; set; }
 
