@@ -782,6 +782,7 @@ Public Class Form1
     End Sub
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         My.Settings.MainFormSize = Me.Size
+        NotifyIcon1.Dispose()
     End Sub
     Private Sub RadButtonUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadButtonUpdate.Click
         UpdateLists.ShowDialog()

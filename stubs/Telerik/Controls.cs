@@ -216,6 +216,7 @@ namespace Telerik.WinControls.UI
             this.toolStrip = toolStrip;
             toolStrip.Dock = DockStyle.Fill;
             toolStrip.ShowItemToolTips = true;
+            toolStrip.Font = Font;
             Controls.Add(toolStrip);
         }
 

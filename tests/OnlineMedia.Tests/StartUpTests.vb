@@ -82,9 +82,12 @@ Public Class StartUpTests
         Ui.Run(Sub()
                    Dim form = Ui.MainForm()
                    form.Size = New System.Drawing.Size(640, 560)
+                   Dim trayIconDisposed As Boolean = False
+                   AddHandler form.NotifyIcon1.Disposed, Sub() trayIconDisposed = True
                    form.ExitToolStripMenuItem.PerformClick()
                    Ui.Pump()
                    Assert.True(form.IsDisposed)
+                   Assert.True(trayIconDisposed)
                    Assert.Equal(form.Size, Global.OnlineMedia.My.MySettings.Default.MainFormSize)
                End Sub)
     End Sub
