@@ -78,11 +78,17 @@ namespace RealAudioObjects
         event DRealAudioEvents_OnRecordableStateChangeEventHandler DRealAudioEvents_Event.OnRecordableStateChange { add { add_OnRecordableStateChange(value); } remove { remove_OnRecordableStateChange(value); } }
 
         /// <summary>
-        /// Withdraws every sink still advised and releases the connection point; Dispose runs it.
+        /// Runs the cleanup when the provider is collected without Dispose.
         /// </summary>
-#pragma warning disable 465
-        public void Finalize() {
-#pragma warning restore 465
+        ~DRealAudioEvents_EventProvider() {
+            this.Cleanup();
+        }
+
+        /// <summary>
+        /// Withdraws every sink still advised and releases the connection point; Dispose and the
+        /// finalizer run it.
+        /// </summary>
+        private void Cleanup() {
             lock (this) {
                 if (this.m_ConnectionPoint == null) {
                     return;

@@ -1447,7 +1447,7 @@ namespace RealAudioObjects {
         /// Runs the finalization cleanup right away instead of waiting for the garbage collector.
         /// </summary>
         public void Dispose() {
-            this.Finalize();
+            this.Cleanup();
             // This stops the runtime from running the same cleanup a second time when the object
             // is collected.
             System.GC.SuppressFinalize(this);
