@@ -395,6 +395,9 @@ namespace Telerik.WinControls.UI
             };
             view.CellValueChanged += delegate(object sender, DataGridViewCellEventArgs e) { KeepEdits(e.RowIndex); };
             view.RowValidated += delegate(object sender, DataGridViewCellEventArgs e) { KeepEdits(e.RowIndex); };
+            // Mono raises neither event above for a row whose only edit was typed into the new row;
+            // the row above the next new row holds it.
+            view.UserAddedRow += delegate(object sender, DataGridViewRowEventArgs e) { KeepEdits(e.Row.Index - 1); };
             view.UserDeletingRow += delegate(object sender, DataGridViewRowCancelEventArgs e)
             {
                 GridViewDataRowInfo row = e.Row.Tag as GridViewDataRowInfo;
