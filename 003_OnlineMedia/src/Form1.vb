@@ -781,7 +781,7 @@ Public Class Form1
         Next
     End Sub
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        My.Settings.MainFormSize = Me.Size
+        My.Settings.MainFormSize = If(Me.WindowState = FormWindowState.Normal, Me.Size, Me.RestoreBounds.Size)
         NotifyIcon1.Dispose()
     End Sub
     Private Sub RadButtonUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadButtonUpdate.Click

@@ -29,10 +29,10 @@ Public Class MPVideo
     End Sub
 
     Private Sub MPVideo_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        My.Settings.MySize = Me.Size
+        My.Settings.MySize = If(Me.WindowState = FormWindowState.Normal, Me.Size, Me.RestoreBounds.Size)
         Form1.TVFavorities.Enabled = False
-        ' This runs after MySize is set, so the saved file holds the closing size and the bound
-        ' location.
+        ' This runs after MySize is set, so the saved file holds the normal (not minimized or
+        ' maximized) size and the bound location.
         My.Settings.Save()
 
     End Sub

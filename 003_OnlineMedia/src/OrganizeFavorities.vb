@@ -26,21 +26,21 @@ Public Class OrganizeFavorities
         For Each xRowInfoTV In Me.RadGridViewTV.Rows
             ' The Name cell is the value name, so rows sharing a Name keep only the last row's
             ' URL.
-            xRegKeyTV.SetValue(CStr(xRowInfoTV.Cells(0).Value), xRowInfoTV.Cells(1).Value)
+            xRegKeyTV.SetValue(CStr(xRowInfoTV.Cells(0).Value), If(xRowInfoTV.Cells(1).Value, ""))
         Next
         xRegKeyTV.Close()
         'save Radio stations into registry
         Registry.LocalMachine.DeleteSubKey("SOFTWARE\OnlineMedia\Favorities\Radio", False)
         xRegKeyRadio = Registry.LocalMachine.CreateSubKey("SOFTWARE\OnlineMedia\Favorities\Radio")
         For Each xRowInfoRadio In Me.RadGridViewRadio.Rows
-            xRegKeyRadio.SetValue(CStr(xRowInfoRadio.Cells(0).Value), xRowInfoRadio.Cells(1).Value)
+            xRegKeyRadio.SetValue(CStr(xRowInfoRadio.Cells(0).Value), If(xRowInfoRadio.Cells(1).Value, ""))
         Next
         xRegKeyRadio.Close()
         'save Newspaper stations into registry
         Registry.LocalMachine.DeleteSubKey("SOFTWARE\OnlineMedia\Favorities\Newspaper", False)
         xRegKeyNewspaper = Registry.LocalMachine.CreateSubKey("SOFTWARE\OnlineMedia\Favorities\Newspaper")
         For Each xRowInfoNewspaper In Me.RadGridViewNewspaper.Rows
-            xRegKeyNewspaper.SetValue(CStr(xRowInfoNewspaper.Cells(0).Value), xRowInfoNewspaper.Cells(1).Value)
+            xRegKeyNewspaper.SetValue(CStr(xRowInfoNewspaper.Cells(0).Value), If(xRowInfoNewspaper.Cells(1).Value, ""))
         Next
         xRegKeyNewspaper.Close()
         Me.Close()

@@ -22,13 +22,21 @@ Partial Public Class UpdateLists
     End Sub
     ''' <summary>
     ''' Hands the progress bar and the form to tobj and runs its Update on a background thread, so
-    ''' the dialog paints while Timer1 waits for CanClose.
+    ''' the dialog paints while Timer1 waits for CanClose. A failed update (no list host, a file that
+    ''' can't be written) is told to the user and the dialog closes.
     ''' </summary>
     Private Sub UpdateLists_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
         tobj.pb = pb
         tobj.MainFrm = Me
         AddHandler tobj.Finished, AddressOf Finished
-        Dim worker As New System.Threading.Thread(AddressOf tobj.Update)
+        Dim worker As New System.Threading.Thread(Sub()
+                                                      Try
+                                                          tobj.Update()
+                                                      Catch ex As Exception
+                                                          tobj.CanClose = True
+                                                          MsgBox(ex.Message)
+                                                      End Try
+                                                  End Sub)
         worker.IsBackground = True
         worker.Start()
     End Sub

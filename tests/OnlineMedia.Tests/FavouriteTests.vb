@@ -76,10 +76,13 @@ Public Class FavouriteTests
                    Assert.Equal(0, organizer.RadGridViewRadio.Rows.Count)
                    Row(organizer.RadGridViewTV, "One").Cells(1).Value = "mms://tv.example/first"
                    Row(organizer.RadGridViewTV, "Two").Delete()
+                   organizer.RadGridViewTV.Rows.Add("Three", Nothing)
+                   organizer.RadGridViewTV.Rows.Add("Four", "mms://tv.example/four")
                    organizer.RadButtonSave.PerformClick()
                    Dim tv = Registry.LocalMachine.OpenSubKey(Favourites & "\TV")
-                   Assert.Equal({"One"}, tv.GetValueNames())
+                   Assert.Equal({"Four", "One", "Three"}, tv.GetValueNames().OrderBy(Function(n) n))
                    Assert.Equal("mms://tv.example/first", tv.GetValue("One"))
+                   Assert.Equal("", tv.GetValue("Three"))
                    Assert.Equal(0, Registry.LocalMachine.OpenSubKey(Favourites & "\Radio").GetValueNames().Length)
                End Sub)
     End Sub

@@ -29,6 +29,24 @@ Public Class UpdateTests
     End Sub
 
     <Fact>
+    Public Sub UpdateListsSaysWhyAndClosesWhenTheListHostCannotBeReached()
+        Dim proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:1")
+        Try
+            Ui.Run(Sub()
+                       Dim dialog = Ui.Forms.UpdateLists
+                       Dim said As String = Ui.AnswerMessageBox(AddressOf dialog.Show)
+                       Assert.NotNull(said)
+                       Assert.DoesNotContain("Changes in lists", said)
+                       Ui.Pump(1500)
+                       Assert.True(dialog.IsDisposed)
+                   End Sub)
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DownloadSkipsANameThatLeavesTheProgramFolder()
         Ui.Run(Sub()
                    Dim outside As String = IO.Path.GetFullPath(IO.Path.Combine(Application.StartupPath, "..", "outside.xml"))
