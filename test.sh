@@ -7,7 +7,9 @@ port="${PORTAL_PORT:-8765}"
 export MONO_IOMAP=all DOTNET_CLI_TELEMETRY_OPTOUT=1
 dotnet build OnlineMedia.slnx
 if [ -z "${DISPLAY:-}" ]; then
-  Xvfb :97 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  # -noreset: the display stays open when the last program leaves it (the first test host ends
+  # before the second connects), so a new connection never meets the server in its reset.
+  Xvfb :97 -screen 0 1280x1024x24 -noreset >/dev/null 2>&1 &
   xvfb=$!
   export DISPLAY=:97
 fi
