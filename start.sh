@@ -4,9 +4,9 @@
 set -eu
 cd "$(dirname "$0")"
 port="${PORTAL_PORT:-8765}"
-app=003_OnlineMedia/src/bin/Debug/net48
-dotnet build -nologo -v q 003_OnlineMedia/src/OnlineMedia.vbproj
-python3 stubs/portal/portal.py "$port" 003_OnlineMedia/src/Lists &
+app=src/OnlineMedia/bin/Debug/net48
+dotnet build -nologo -v q src/OnlineMedia/OnlineMedia.vbproj
+python3 stubs/portal/portal.py "$port" src/OnlineMedia/Lists &
 portal=$!
 trap 'kill $portal' EXIT
 sleep 1

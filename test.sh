@@ -13,7 +13,7 @@ if [ -z "${DISPLAY:-}" ]; then
   xvfb=$!
   export DISPLAY=:97
 fi
-python3 stubs/portal/portal.py "$port" 003_OnlineMedia/src/Lists &
+python3 stubs/portal/portal.py "$port" src/OnlineMedia/Lists &
 portal=$!
 trap 'kill $portal ${xvfb:-} 2>/dev/null' EXIT
 sleep 1
