@@ -6,11 +6,11 @@ namespace RealAudioObjects
     using System.Runtime.InteropServices.ComTypes;
 
     /// <summary>
-    /// Dispatch-only event interface (InterfaceType 2 is InterfaceIsIDispatch): the control raises
+    /// Dispatch-only event interface: the control raises
     /// each event by DispId, so the DispId values, not method order or names, must match the type
     /// library. Changing a DispId silently stops that event from arriving.
     /// </summary>
-    [Guid("CFCDAA02-8BE4-11CF-B84B-0020AFBBCCFA"), InterfaceType(2), ComImport, TypeLibType((short) 0x1010)]
+    [Guid("CFCDAA02-8BE4-11CF-B84B-0020AFBBCCFA"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), ComImport, TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
     public interface DRealAudioEvents
     {
         /// <summary>

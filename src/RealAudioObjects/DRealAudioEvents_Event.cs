@@ -7,7 +7,7 @@ namespace RealAudioObjects
     /// creates a DRealAudioEvents_EventProvider for a component that offers the interface, and
     /// every add or remove of a handler runs through that provider's add_ and remove_ methods.
     /// </summary>
-    [ComEventInterface(typeof(DRealAudioEvents), typeof(DRealAudioEvents_EventProvider)), ComVisible(false), TypeLibType((short) 0x10)]
+    [ComEventInterface(typeof(DRealAudioEvents), typeof(DRealAudioEvents_EventProvider)), ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface DRealAudioEvents_Event
     {
         event DRealAudioEvents_OnGotoURLEventHandler OnGotoURL;
