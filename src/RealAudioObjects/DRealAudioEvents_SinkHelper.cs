@@ -121,20 +121,20 @@ namespace RealAudioObjects {
         /// silently; otherwise the handler runs on the caller's thread before control returns to
         /// the player, so a slow handler holds up the player.
         /// </summary>
-        public void OnGotoURL(string a, string b) {
+        public void OnGotoURL(string url, string target) {
             // The field is read twice, once for the test and once for the call, so a handler that
             // is cleared from another thread between the two reads can cause a
             // NullReferenceException.
             if ((this.m_OnGotoURLDelegate != null)) {
                 // An exception thrown by the handler is not caught here and passes back into the
                 // interop call that delivered the event.
-                this.m_OnGotoURLDelegate(a, b);
+                this.m_OnGotoURLDelegate(url, target);
             }
         }
         
-        public void OnClipOpened(string a, string b) {
+        public void OnClipOpened(string shortClipName, string url) {
             if ((this.m_OnClipOpenedDelegate != null)) {
-                this.m_OnClipOpenedDelegate(a, b);
+                this.m_OnClipOpenedDelegate(shortClipName, url);
             }
         }
         
@@ -144,15 +144,15 @@ namespace RealAudioObjects {
             }
         }
         
-        public void OnShowStatus(string a) {
+        public void OnShowStatus(string statusText) {
             if ((this.m_OnShowStatusDelegate != null)) {
-                this.m_OnShowStatusDelegate(a);
+                this.m_OnShowStatusDelegate(statusText);
             }
         }
         
-        public void OnPositionChange(int a, int b) {
+        public void OnPositionChange(int lPos, int lLen) {
             if ((this.m_OnPositionChangeDelegate != null)) {
-                this.m_OnPositionChangeDelegate(a, b);
+                this.m_OnPositionChangeDelegate(lPos, lLen);
             }
         }
         
@@ -160,39 +160,39 @@ namespace RealAudioObjects {
         /// Volume arrives as a 16-bit short, unlike the int-typed events; the delegate signature
         /// must keep that type to match the interface.
         /// </summary>
-        public void OnVolumeChange(short a) {
+        public void OnVolumeChange(short nVol) {
             if ((this.m_OnVolumeChangeDelegate != null)) {
-                this.m_OnVolumeChangeDelegate(a);
+                this.m_OnVolumeChangeDelegate(nVol);
             }
         }
         
-        public void OnMuteChange(int a) {
+        public void OnMuteChange(int bMute) {
             if ((this.m_OnMuteChangeDelegate != null)) {
-                this.m_OnMuteChangeDelegate(a);
+                this.m_OnMuteChangeDelegate(bMute);
             }
         }
         
-        public void OnTitleChange(string a) {
+        public void OnTitleChange(string bstrTitle) {
             if ((this.m_OnTitleChangeDelegate != null)) {
-                this.m_OnTitleChangeDelegate(a);
+                this.m_OnTitleChangeDelegate(bstrTitle);
             }
         }
         
-        public void OnAuthorChange(string a) {
+        public void OnAuthorChange(string bstrAuthor) {
             if ((this.m_OnAuthorChangeDelegate != null)) {
-                this.m_OnAuthorChangeDelegate(a);
+                this.m_OnAuthorChangeDelegate(bstrAuthor);
             }
         }
         
-        public void OnCopyrightChange(string a) {
+        public void OnCopyrightChange(string bstrCopyright) {
             if ((this.m_OnCopyrightChangeDelegate != null)) {
-                this.m_OnCopyrightChangeDelegate(a);
+                this.m_OnCopyrightChangeDelegate(bstrCopyright);
             }
         }
         
-        public void OnPlayStateChange(int a) {
+        public void OnPlayStateChange(int lNewState) {
             if ((this.m_OnPlayStateChangeDelegate != null)) {
-                this.m_OnPlayStateChangeDelegate(a);
+                this.m_OnPlayStateChangeDelegate(lNewState);
             }
         }
         
@@ -200,21 +200,21 @@ namespace RealAudioObjects {
         /// Six arguments in this exact order (short, two ints, three strings); changing the
         /// delegate or this method alone would break the match with DRealAudioEvents.
         /// </summary>
-        public void OnErrorMessage(short a, int b, int c, string d, string e, string f) {
+        public void OnErrorMessage(short uSeverity, int uRMACode, int uUserCode, string pUserString, string pMoreInfoURL, string pErrorString) {
             if ((this.m_OnErrorMessageDelegate != null)) {
-                this.m_OnErrorMessageDelegate(a, b, c, d, e, f);
+                this.m_OnErrorMessageDelegate(uSeverity, uRMACode, uUserCode, pUserString, pMoreInfoURL, pErrorString);
             }
         }
         
-        public void OnStatsInfoChange(string a) {
+        public void OnStatsInfoChange(string bstrStats) {
             if ((this.m_OnStatsInfoChangeDelegate != null)) {
-                this.m_OnStatsInfoChangeDelegate(a);
+                this.m_OnStatsInfoChangeDelegate(bstrStats);
             }
         }
         
-        public void OnContacting(string a) {
+        public void OnContacting(string bstrContacting) {
             if ((this.m_OnContactingDelegate != null)) {
-                this.m_OnContactingDelegate(a);
+                this.m_OnContactingDelegate(bstrContacting);
             }
         }
         
@@ -223,15 +223,15 @@ namespace RealAudioObjects {
         /// gets the pre-seek call first only if the player sends them in that order, since the sink
         /// does not enforce it.
         /// </summary>
-        public void OnPreSeek(int a, int b) {
+        public void OnPreSeek(int lOldTime, int lNewTime) {
             if ((this.m_OnPreSeekDelegate != null)) {
-                this.m_OnPreSeekDelegate(a, b);
+                this.m_OnPreSeekDelegate(lOldTime, lNewTime);
             }
         }
         
-        public void OnPostSeek(int a, int b) {
+        public void OnPostSeek(int lOldTime, int lNewTime) {
             if ((this.m_OnPostSeekDelegate != null)) {
-                this.m_OnPostSeekDelegate(a, b);
+                this.m_OnPostSeekDelegate(lOldTime, lNewTime);
             }
         }
         
@@ -257,63 +257,63 @@ namespace RealAudioObjects {
         /// The five mouse methods all take three ints and the three key methods two ints, passed on
         /// as they arrive.
         /// </summary>
-        public void OnLButtonDown(int a, int b, int c) {
+        public void OnLButtonDown(int nFlags, int nX, int nY) {
             if ((this.m_OnLButtonDownDelegate != null)) {
-                this.m_OnLButtonDownDelegate(a, b, c);
+                this.m_OnLButtonDownDelegate(nFlags, nX, nY);
             }
         }
         
-        public void OnLButtonUp(int a, int b, int c) {
+        public void OnLButtonUp(int nFlags, int nX, int nY) {
             if ((this.m_OnLButtonUpDelegate != null)) {
-                this.m_OnLButtonUpDelegate(a, b, c);
+                this.m_OnLButtonUpDelegate(nFlags, nX, nY);
             }
         }
         
-        public void OnRButtonDown(int a, int b, int c) {
+        public void OnRButtonDown(int nFlags, int nX, int nY) {
             if ((this.m_OnRButtonDownDelegate != null)) {
-                this.m_OnRButtonDownDelegate(a, b, c);
+                this.m_OnRButtonDownDelegate(nFlags, nX, nY);
             }
         }
         
-        public void OnRButtonUp(int a, int b, int c) {
+        public void OnRButtonUp(int nFlags, int nX, int nY) {
             if ((this.m_OnRButtonUpDelegate != null)) {
-                this.m_OnRButtonUpDelegate(a, b, c);
+                this.m_OnRButtonUpDelegate(nFlags, nX, nY);
             }
         }
         
-        public void OnMouseMove(int a, int b, int c) {
+        public void OnMouseMove(int nFlags, int nX, int nY) {
             if ((this.m_OnMouseMoveDelegate != null)) {
-                this.m_OnMouseMoveDelegate(a, b, c);
+                this.m_OnMouseMoveDelegate(nFlags, nX, nY);
             }
         }
         
-        public void OnKeyDown(int a, int b) {
+        public void OnKeyDown(int nFlags, int nKey) {
             if ((this.m_OnKeyDownDelegate != null)) {
-                this.m_OnKeyDownDelegate(a, b);
+                this.m_OnKeyDownDelegate(nFlags, nKey);
             }
         }
         
-        public void OnKeyUp(int a, int b) {
+        public void OnKeyUp(int nFlags, int nKey) {
             if ((this.m_OnKeyUpDelegate != null)) {
-                this.m_OnKeyUpDelegate(a, b);
+                this.m_OnKeyUpDelegate(nFlags, nKey);
             }
         }
         
-        public void OnKeyPress(int a, int b) {
+        public void OnKeyPress(int nFlags, int nKey) {
             if ((this.m_OnKeyPressDelegate != null)) {
-                this.m_OnKeyPressDelegate(a, b);
+                this.m_OnKeyPressDelegate(nFlags, nKey);
             }
         }
         
-        public void OnBuffering(int a, int b) {
+        public void OnBuffering(int lFlags, int lPercentage) {
             if ((this.m_OnBufferingDelegate != null)) {
-                this.m_OnBufferingDelegate(a, b);
+                this.m_OnBufferingDelegate(lFlags, lPercentage);
             }
         }
         
-        public void OnStateChange(int a, int b) {
+        public void OnStateChange(int lOldState, int lNewState) {
             if ((this.m_OnStateChangeDelegate != null)) {
-                this.m_OnStateChangeDelegate(a, b);
+                this.m_OnStateChangeDelegate(lOldState, lNewState);
             }
         }
         
@@ -321,9 +321,9 @@ namespace RealAudioObjects {
         /// The only event with a bool argument; the COM-to-bool conversion happens in interop
         /// before this method runs.
         /// </summary>
-        public void OnRecordableStateChange(bool a) {
+        public void OnRecordableStateChange(bool bRecordable) {
             if ((this.m_OnRecordableStateChangeDelegate != null)) {
-                this.m_OnRecordableStateChangeDelegate(a);
+                this.m_OnRecordableStateChangeDelegate(bRecordable);
             }
         }
     }
