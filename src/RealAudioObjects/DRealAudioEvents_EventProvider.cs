@@ -35,7 +35,7 @@ namespace RealAudioObjects {
             // This is the interface identifier of the outgoing event interface, given as its 16
             // raw bytes. FindConnectionPoint matches on it, so any change to these bytes makes the
             // lookup fail or return a different connection point.
-            System.Guid tmp = new System.Guid(new byte[] {
+            System.Guid eventInterfaceId = new System.Guid(new byte[] {
                     2,
                     170,
                     205,
@@ -55,9 +55,9 @@ namespace RealAudioObjects {
             // If the container has no connection point for this identifier, COM reports an error
             // that surfaces here as an exception. In that case m_ConnectionPoint stays null and
             // the add does not complete.
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref tmp, out pCP);
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref eventInterfaceId, out pCP);
             // From this line on, the add methods rely on this field being non-null.
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(pCP));
+            this.m_ConnectionPoint = pCP;
             // Starting a fresh list here means no helper from a connection point that was already
             // released is ever compared with the new one.
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
