@@ -632,7 +632,6 @@ Public Class Form1
     End Sub
     Private Sub OrganizeFavoritiesClicked(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            Dim mRTF As Telerik.WinControls.UI.RadMenuItem = CType(sender, Telerik.WinControls.UI.RadMenuItem)
             ' The menu is rebuilt from the registry after the dialog closes, so any changes made
             ' there show up.
             OrganizeFavorities.ShowDialog()

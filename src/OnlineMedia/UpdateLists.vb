@@ -57,19 +57,16 @@ Public Class UpdateProgressBar
     Public MainFrm As Form
     Public CanClose As Boolean = False
     Public Sub Update()
-        Dim b() As Byte = New Byte(4096) {}
         Dim strLine As String
-        Dim tmp As Integer = 0
         Dim lines As Integer
 
-        Dim MemStream As New MemoryStream
         Dim HTTPreq As HttpWebRequest = HttpWebRequest.Create("http://www.lists-host.example/UpdateList.txt")
         Dim HTTPresp As HttpWebResponse = HTTPreq.GetResponse()
         Dim MyReader As New StreamReader(HTTPresp.GetResponseStream)
 
 
         Do While Not MyReader.EndOfStream
-            Dim stmp As String = MyReader.ReadLine()
+            MyReader.ReadLine()
             lines += 1
         Loop
         pb.Maximum = lines
@@ -93,7 +90,6 @@ Public Class UpdateProgressBar
     End Sub
     Public Sub download(ByVal line As String)
         Dim b() As Byte = New Byte(4096) {}
-        Dim tmp As Integer = 0
 
         Dim baseDir As String = Path.GetFullPath(Application.StartupPath).TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar
         Dim targetPath As String = Path.GetFullPath(Application.StartupPath & "\" & line)
@@ -102,23 +98,20 @@ Public Class UpdateProgressBar
             Return
         End If
 
-        Dim MemStream As New MemoryStream
         Dim HTTPreq As HttpWebRequest = HttpWebRequest.Create("http://www.lists-host.example/" & line)
         Dim HTTPresp As HttpWebResponse = HTTPreq.GetResponse()
         Dim HTTPstream As Stream = HTTPresp.GetResponseStream()
         Dim readsize As Integer
-        Dim readtotalsize As Integer = 0
-        Dim MemStrem As New MemoryStream
+        Dim MemStream As New MemoryStream
         Do
             readsize = HTTPstream.Read(b, 0, 4096)
             If (readsize > 0) Then
-                MemStrem.Write(b, 0, readsize)
-                readtotalsize = readtotalsize + readsize
+                MemStream.Write(b, 0, readsize)
             End If
         Loop While (readsize > 0)
         Dim Filstream As New FileStream(targetPath, FileMode.Create, FileAccess.Write)
-        Filstream.Write(MemStrem.ToArray(), 0, CInt(MemStrem.Length))
-        MemStrem.Close()
+        Filstream.Write(MemStream.ToArray(), 0, CInt(MemStream.Length))
+        MemStream.Close()
         pb.Value1 += 1
         HTTPresp.Close()
         HTTPstream.Close()
